@@ -5,7 +5,7 @@ Public Class frmDisclaimer
     ''' <summary>
     ''' Relative paths resolve against the current working directory, not the executable's folder.
     ''' </summary>
-    Const C_GRAPHICS_DIR As String = "GRAPHICS\"
+    Const C_GRAPHICS_DIR As String = "GRAPHICS/"
     Const C_GALTERIO_LOGO_FILE As String = C_GRAPHICS_DIR & "BRARELIA.JPG"
     Const C_DISCLAIMER_RTFFILE As String = C_GRAPHICS_DIR & "DCLAIM.RTF"
 #End Region

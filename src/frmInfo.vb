@@ -3,7 +3,7 @@ Public Class frmInfo
     ''' Relative path, resolved against the process's current directory rather than the program's
     ''' folder.
     ''' </summary>
-    Private Const C_GRAPHICS_DIR As String = "GRAPHICS\"
+    Private Const C_GRAPHICS_DIR As String = "GRAPHICS/"
 
     Private Const C_TAB1_FILENAME As String = C_GRAPHICS_DIR + "UGRUND_BETON.JPG"
     Private Const C_TAB2A_FILENAME As String = C_GRAPHICS_DIR + "DB_EINZEL.JPG"

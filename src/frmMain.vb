@@ -6,15 +6,15 @@ Public Class frmMain
     ''' Field positions in a fixed-width record. For example, the minimum width takes columns 29 to
     ''' 34.
     ''' </summary>
-    Const C_MARTYPESTART = 0         ' Bezeichnung
-    Const C_MARTYPELEN = 22
-    Const C_HEIGHTSTART = 23
-    Const C_HEIGHTLEN = 6
-    Const C_MINWIDTHSTART = 29      ' Min Breite
-    Const C_MINWIDTHLEN = 6
-    Const C_MAXWIDTHSTART = 35      ' Max Breite
-    Const C_MAXWIDTHLEN = 6
-    Const C_NICHTDRUCKFEST = 2      ' Typ 
+    Friend Const C_MARTYPESTART = 0         ' Bezeichnung
+    Friend Const C_MARTYPELEN = 22
+    Friend Const C_HEIGHTSTART = 23
+    Friend Const C_HEIGHTLEN = 6
+    Friend Const C_MINWIDTHSTART = 29      ' Min Breite
+    Friend Const C_MINWIDTHLEN = 6
+    Friend Const C_MAXWIDTHSTART = 35      ' Max Breite
+    Friend Const C_MAXWIDTHLEN = 6
+    Friend Const C_NICHTDRUCKFEST = 2      ' Typ 
     Const C_MARTYPESARR_START = 1
     Const C_DRAWING_MISSING = "DRAWING_MISSING.JPG"
 

@@ -2,7 +2,7 @@ Imports System.Drawing.Printing
 
 Partial Public Class frmPrint
 
-    Const C_GRAPHICS_DIR = "GRAPHICS\"
+    Const C_GRAPHICS_DIR = "GRAPHICS/"
 
     ''' <summary>
     ''' The path is relative, so it resolves against the current working directory, not the program
