@@ -16,7 +16,7 @@ Public Class frmMain
     Friend Const C_MAXWIDTHLEN = 6
     Friend Const C_NICHTDRUCKFEST = 2      ' Typ 
     Const C_MARTYPESARR_START = 1
-    Const C_DRAWING_MISSING = "DRAWING_MISSING.JPG"
+    Friend Const C_DRAWING_MISSING = "DRAWING_MISSING.JPG"
 
     Public Structure struct_Markise
         Public Markisennr As Integer

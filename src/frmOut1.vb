@@ -1,7 +1,6 @@
 Public Class frmOut1
 
     Const C_GRAPHICS_DIR = "GRAPHICS/"
-    Const C_DRAWING_MISSING = "DRAWING_MISSING.JPG"
 
     ' Aufrufendes Hauptformular
     Public frmParent As frmMain
@@ -99,7 +98,7 @@ Public Class frmOut1
     Public Function GetMarGraphics(ByVal sKonsType As String, ByVal sMarType As String) As String
         Dim sFile As String = C_GRAPHICS_DIR & sMarType.Trim & "_" & sKonsType.Trim.Substring(1, 1) & ".JPG"
 
-        If Not IO.File.Exists(sFile) Then sFile = C_GRAPHICS_DIR & C_DRAWING_MISSING
+        If Not IO.File.Exists(sFile) Then sFile = C_GRAPHICS_DIR & frmMain.C_DRAWING_MISSING
         Return sFile
     End Function
 
