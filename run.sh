@@ -36,7 +36,7 @@ test)
     runner="$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
     cd tests/Konsolenberechnung.Tests/bin/Release/net48
     set +e
-    xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" Konsolenberechnung.Tests.dll -parallel none | tee /tmp/konsolenberechnung-tests.log
+    timeout 1200 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" Konsolenberechnung.Tests.dll -parallel none | tee /tmp/konsolenberechnung-tests.log
     status=${PIPESTATUS[0]}
     set -e
     # One closing line: "N passed, N failed".
