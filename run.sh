@@ -19,9 +19,9 @@ setup() {
         $SUDO env DEBIAN_FRONTEND=noninteractive apt-get install -y --no-install-recommends "${need[@]}"
     fi
     # The printer: CUPS with cups-pdf as default, which writes each printed page to ~/PDF.
-    if ! lpstat -r >/dev/null 2>&1; then
+    if ! lpstat -r 2>/dev/null | grep -q "is running"; then
         $SUDO cupsd
-        for _ in $(seq 40); do lpstat -r >/dev/null 2>&1 && break; sleep 0.5; done
+        for _ in $(seq 40); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.5; done
     fi
     if ! lpstat -d 2>/dev/null | grep -q "system default destination"; then
         $SUDO lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd
