@@ -23,7 +23,7 @@ setup() {
         $SUDO cupsd
         for _ in $(seq 40); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.5; done
     fi
-    if ! lpstat -d 2>/dev/null | grep -q "system default destination"; then
+    if ! lpstat -d 2>/dev/null | grep -q "^system default destination:"; then
         $SUDO lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd
         $SUDO lpadmin -d PDF
     fi
