@@ -331,7 +331,10 @@ Partial Public Class frmPrint
         ' The current page settings are applied before the preview so it matches what the print
         ' would give.
         PrintDocument1.DefaultPageSettings = sPageSettings
+        ' The preview sets its own print controller; the one before it is set back so that Drucken prints.
+        Dim oPrintController As System.Drawing.Printing.PrintController = PrintDocument1.PrintController
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = oPrintController
         ' Resetting the result keeps this form open after the preview or print.
         Me.DialogResult = Windows.Forms.DialogResult.None
 

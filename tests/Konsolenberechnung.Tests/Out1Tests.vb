@@ -115,6 +115,11 @@ Public Class Out1Tests
                                           Sub(f)
                                               Dim print = CType(f, frmPrint)
                                               print.tbText.Text = "Kunde Meier"
+                                              ' A preview first: the print afterwards in the same menu still reaches the printer.
+                                              Dim rendered As Boolean = False
+                                              AddHandler print.PrintDocument1.EndPrint, Sub() rendered = True
+                                              Dialogs(AddressOf print.btnPreview.PerformClick, Sub(d) CType(d, PrintPreviewDialog).PrintPreviewControl.Refresh())
+                                              Assert.True(rendered)
                                               Dialogs(AddressOf print.btnPrint.PerformClick, Sub(d) CType(d.AcceptButton, Button).PerformClick())
                                           End Sub))
         End Using
