@@ -4,6 +4,9 @@ Partial Class frmInfo
     'Überschreibungen von Dispose, um die Komponentenliste zu bereinigen..
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            For Each oImage As Drawing.Bitmap In {Tab1Image, Tab2AImage, Tab2B1Image, Tab2B2Image, Tab2B3Image, Tab2B4Image, Tab3AImage, Tab4K1Image, Tab4K2Image}
+                If oImage IsNot Nothing Then oImage.Dispose()
+            Next
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If

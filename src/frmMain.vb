@@ -93,8 +93,8 @@ Public Class frmMain
             ' frmOut1.lblMarType.Text <> "ERROR..." on computing-Error
             If frmOut1.lblMarType.Text.Length > 1 Then
                 frmOut1.ShowDialog(Me)
-                frmOut1.Dispose()
             End If
+            frmOut1.Dispose()
             btnCompute.Enabled = True
         End If
 

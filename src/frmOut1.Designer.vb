@@ -7,6 +7,7 @@ Partial Class frmOut1
     'Form overrides dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            If PicKonsole1.Image IsNot Nothing Then PicKonsole1.Image.Dispose()
             If Not components Is Nothing Then
                 components.Dispose()
             End If

@@ -86,6 +86,7 @@ Public Class frmOut1
         End With
         bUpdating = False
 
+        If PicKonsole1.Image IsNot Nothing Then PicKonsole1.Image.Dispose()
         PicKonsole1.Image = New Bitmap(GetMarGraphics(aKonVariants(1), frmParent.cmbMarType.Text))
         Return True
 

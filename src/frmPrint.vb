@@ -308,11 +308,21 @@ Partial Public Class frmPrint
             If sVar3.Trim <> "" Then
                 ' Formatierungserweiterung falls langer Text und + enthalten
                 fTabPos = 0
-                If sVar2.IndexOf("+"c) >= 0 Then fTabPos = 80
+                ' Variant 3 moves down 80 for each of variants 1 and 2 that has a "+".
+                If sVar1.IndexOf("+"c) >= 0 Then fTabPos = 80
+                If sVar2.IndexOf("+"c) >= 0 Then fTabPos += 80
                 e.Graphics.DrawString("Variante 3:" & vbCrLf & sVar3 & vbCrLf, fPriceFont, Brushes.Black, printWidthy, graphicPosy + 450 + fTabPos, oStrFormat)
             End If
         End If
 
+
+        ' Logo, fonts and format are made anew for each page and released after it.
+        myImage.Dispose()
+        fRegularFont.Dispose()
+        fBoldFont.Dispose()
+        fKoordFont.Dispose()
+        fPriceFont.Dispose()
+        oStrFormat.Dispose()
 
         ' Everything is laid out for one sheet, and text that runs past the page bottom is cut
         ' off.

@@ -4,6 +4,9 @@ Partial Class frmVariant
     'Form overrides dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            For Each oPic As PictureBox In {PicVariant1A, PicVariant1B, PicVariant2A, PicVariant2B, PicVariant3A, PicVariant3B}
+                If oPic.Image IsNot Nothing Then oPic.Image.Dispose()
+            Next
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
