@@ -46,7 +46,7 @@ Partial Class frmMain
         Me.btnVersion = New System.Windows.Forms.Button()
         Me.Tabellen_erzeugen = New System.Windows.Forms.Button()
         Me.lblRabatt = New System.Windows.Forms.Label()
-        Me.cmbRabatt = New System.Windows.Forms.TextBox()
+        Me.tbRabatt = New System.Windows.Forms.TextBox()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         Me.SuspendLayout()
@@ -283,17 +283,17 @@ Partial Class frmMain
         Me.lblRabatt.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.lblRabatt.Visible = False
         '
-        'cmbRabatt
+        'tbRabatt
         '
-        Me.cmbRabatt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.cmbRabatt.Location = New System.Drawing.Point(296, 328)
-        Me.cmbRabatt.MaxLength = 5
-        Me.cmbRabatt.Name = "cmbRabatt"
-        Me.cmbRabatt.Size = New System.Drawing.Size(32, 20)
-        Me.cmbRabatt.TabIndex = 9
-        Me.cmbRabatt.Text = "0"
-        Me.cmbRabatt.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.cmbRabatt.Visible = False
+        Me.tbRabatt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.tbRabatt.Location = New System.Drawing.Point(296, 328)
+        Me.tbRabatt.MaxLength = 5
+        Me.tbRabatt.Name = "tbRabatt"
+        Me.tbRabatt.Size = New System.Drawing.Size(32, 20)
+        Me.tbRabatt.TabIndex = 9
+        Me.tbRabatt.Text = "0"
+        Me.tbRabatt.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.tbRabatt.Visible = False
         '
         'frmMain
         '
@@ -309,7 +309,7 @@ Partial Class frmMain
         Me.Controls.Add(Me.btnEnd)
         Me.Controls.Add(Me.btnVersion)
         Me.Controls.Add(Me.lblRabatt)
-        Me.Controls.Add(Me.cmbRabatt)
+        Me.Controls.Add(Me.tbRabatt)
         Me.Name = "frmMain"
         Me.Text = "Konsolenberechnungsprogramm - V1.01                   BRARELIA Sonnenschutztechnik Gm" & _
         "bH"
@@ -345,5 +345,5 @@ Partial Class frmMain
     Friend WithEvents btnVersion As System.Windows.Forms.Button
     Friend WithEvents Tabellen_erzeugen As System.Windows.Forms.Button
     Friend WithEvents lblRabatt As System.Windows.Forms.Label
-    Friend WithEvents cmbRabatt As System.Windows.Forms.TextBox
+    Friend WithEvents tbRabatt As System.Windows.Forms.TextBox
 End Class

@@ -63,7 +63,7 @@ Public Class frmMain
 
         ' Takes the first record whose name and projection both match. If none matches,
         ' iSelectedMarNr and the width limits keep their earlier values.
-        For i = 1 To iArrLen
+        For i = C_MARTYPESARR_START To iArrLen
 
             If gvBerechnungen.Markisenarten(i).Bezeichnung = sMarTypeDef Then
                 If gvBerechnungen.Markisenarten(i).Amin = iHeight Then
@@ -77,7 +77,7 @@ Public Class frmMain
         Next i
 
         ' Mögliche Rabattprozente abfragen !!!
-        gvBerechnungen.Rabatt = cmbRabatt.Text
+        gvBerechnungen.Rabatt = tbRabatt.Text
 
         ' Breite kontrollieren:
         If (CInt(tbWidth.Text) < iActMinWidth) Or (CInt(tbWidth.Text) > iActMaxWidth) Then
@@ -138,7 +138,7 @@ Public Class frmMain
 
         cmbMarType.Items.Clear()
         If sVersion.Ländercode = "DE" Then
-            For i = 1 To iArrLen
+            For i = C_MARTYPESARR_START To iArrLen
                 sMarName = gvBerechnungen.Markisenarten(i).Bezeichnung
                 ' Only consecutive duplicates are skipped. Records must be grouped by Bezeichnung,
                 ' or a name shows up more than once.
@@ -151,7 +151,7 @@ Public Class frmMain
                 End If
             Next i
         Else
-            For i = 1 To iArrLen
+            For i = C_MARTYPESARR_START To iArrLen
                 sMarName = gvBerechnungen.Markisenarten(i).Bezeichnung
                 If sOldMarName <> sMarName Then
                     cmbMarType.Items.Add(sMarName)
@@ -195,7 +195,7 @@ Public Class frmMain
             'Tabellen für Medienzentrum erzeugen
             Tabellen_erzeugen.Visible = True
             lblRabatt.Visible = True
-            cmbRabatt.Visible = True
+            tbRabatt.Visible = True
         End If
 
 
@@ -217,7 +217,7 @@ Public Class frmMain
 
         cmbHeight.Items.Clear()
 
-        For i = 1 To iArrLen
+        For i = C_MARTYPESARR_START To iArrLen
 
             If gvBerechnungen.Markisenarten(i).Bezeichnung = sMarName Then
                 cmbHeight.Items.Add(gvBerechnungen.Markisenarten(i).Amin.ToString())

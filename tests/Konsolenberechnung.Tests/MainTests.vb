@@ -41,11 +41,11 @@ Public Class MainTests
     <Fact>
     Public Sub TablesAndDiscountOnlyForSpecialUsers()
         Using main As frmMain = MainWith("VIVA", "3000", "5000", 1)
-            Assert.False(main.Tabellen_erzeugen.Visible Or main.cmbRabatt.Visible)
+            Assert.False(main.Tabellen_erzeugen.Visible Or main.tbRabatt.Visible)
         End Using
         WithSetting("Spezial_User", "True", Sub()
                                                 Using main As frmMain = MainWith("VIVA", "3000", "5000", 1)
-                                                    Assert.True(main.Tabellen_erzeugen.Visible And main.lblRabatt.Visible And main.cmbRabatt.Visible)
+                                                    Assert.True(main.Tabellen_erzeugen.Visible And main.lblRabatt.Visible And main.tbRabatt.Visible)
                                                 End Using
                                             End Sub)
     End Sub
