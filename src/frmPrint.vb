@@ -60,23 +60,23 @@ Partial Public Class frmPrint
 
 #Region "Druckroutinen"
 
-    Private Sub PrintDocument1_PrintPage1(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         Dim myImage As Drawing.Bitmap
 
         ' Linker Rand
-        Dim printWidthy As Single = e.MarginBounds.Left
+        Dim printPosx As Single = e.MarginBounds.Left
         ' Top
         Dim printPosy As Single = e.MarginBounds.Top
         ' Top + Text
         Dim textPosy As Single = e.MarginBounds.Top + 120
         ' Bild
         Dim graphicPosy As Single = e.MarginBounds.Top + 200
-        ' Tabulatorposition für markisendiverse Infos Ausrichung
-        Dim fTabPos As Single = 80
+        ' Versatz von Variante 2 und 3 nach unten
+        Dim fVariantOffset As Single = 80
 
         ' Each value is a distance from the previous tab stop, not an absolute position. The stops
-        ' therefore spread further apart, and the five leading tabs of sTab5 push the value column
+        ' therefore spread further apart, and the four leading tabs of sTab5 push the value column
         ' well to the right.
         Dim aTabPos As Single() = {54, 57, 60, 63, 66, 69, 72}
         Dim sPrintText As String       ' Text (als Kopie)
@@ -85,7 +85,7 @@ Partial Public Class frmPrint
         Dim lPos2 As Integer           ' Loop
         Dim iMax As Integer              ' Maximaler Wert des Index im Array
         '---------
-        Dim sNextPrice As String         ' Einlese-Variable nächstes Markisenset
+        Dim sNextVariant As String       ' Einlese-Variable nächste Konsolenvariante
         Dim sPrice As String         ' Einlese-Variable nächster Preis
         Dim aVariants() As String = Nothing        ' Variablenarray
 
@@ -99,10 +99,10 @@ Partial Public Class frmPrint
 
         Dim oStrFormat As New StringFormat()
 
-        Dim aIsoText As String()
-        aIsoText = Nothing
+        Dim aInfoWords As String()
+        aInfoWords = Nothing
 
-        Dim sAllPrices As String
+        Dim sAllValues As String
         Dim sTab5 As String = sTab & sTab & sTab & sTab
 
         ' Standardschriftart
@@ -110,11 +110,6 @@ Partial Public Class frmPrint
         Dim fBoldFont As New Font("Courier New", 11, FontStyle.Bold)
         Dim fKoordFont As New Font("Courier New", 13, FontStyle.Bold)
         Dim fPriceFont As New Font("Courier New", 13, FontStyle.Regular)
-
-        ' Stift für Bild
-        Dim pPen As Pen = Pens.Black
-
-        Dim platz As Rectangle = New System.Drawing.Rectangle(30, 10, 120, 140)
 
         ' Logo
         myImage = New System.Drawing.Bitmap(C_RAU_LOGO_FILE)
@@ -126,7 +121,7 @@ Partial Public Class frmPrint
         ' When the thickness label is hidden, only an empty line is printed, so the block height
         ' stays the same.
         If frmParent.lblIsolation2.Visible = True Then
-            sOutput = "Distanzpl.Dicke:" & sTab & frmParent.lblIsolation2.Text.ToString
+            sOutput = "Distanzpl.Dicke:" & sTab & frmParent.lblIsolation2.Text
         Else
             sOutput = ""
         End If
@@ -145,7 +140,7 @@ Partial Public Class frmPrint
             second = ""
         End If
 
-        e.Graphics.DrawString(("BRARELIA Sonnenschutztechnik GmbH " & vbCrLf & "Konsolenberechnungsprogramm V" & frmParent.frmParent.sCurrVersion & vbCrLf & DateTime.Now.ToString), fRegularFont, Brushes.Black, printWidthy, printPosy, oStrFormat)
+        e.Graphics.DrawString(("BRARELIA Sonnenschutztechnik GmbH " & vbCrLf & "Konsolenberechnungsprogramm V" & frmParent.frmParent.sCurrVersion & vbCrLf & DateTime.Now.ToString), fRegularFont, Brushes.Black, printPosx, printPosy, oStrFormat)
         e.Graphics.DrawImage(myImage, New Point(520, CInt(printPosy)))
 
         '----
@@ -169,37 +164,37 @@ Partial Public Class frmPrint
                     ' again past 120. After that there are no more breaks, so at most three lines
                     ' come out. MaxLength 180 on the text box keeps the third line near 60
                     ' characters.
-                    aIsoText = tbText.Text.TrimEnd.Split(Chr(32))
-                    iMax = aIsoText.Length - 1
+                    aInfoWords = tbText.Text.TrimEnd.Split(Chr(32))
+                    iMax = aInfoWords.Length - 1
                     '----- nur 2 Zeilen zulassen von max 60 Zeichen und Rest versuchen unterzuordnen
                     lPos2 = 1
                     sPrintText = ""
                     For lPos = 0 To iMax
                         Select Case lPos2
                             Case 1
-                                If sPrintText.Length + aIsoText(lPos).Length > 60 Then
-                                    sPrintText = sPrintText & vbCrLf & aIsoText(lPos) & Chr(32)
+                                If sPrintText.Length + aInfoWords(lPos).Length > 60 Then
+                                    sPrintText = sPrintText & vbCrLf & aInfoWords(lPos) & Chr(32)
                                     lPos2 = 2
                                 Else
-                                    sPrintText = sPrintText & aIsoText(lPos) & Chr(32)
+                                    sPrintText = sPrintText & aInfoWords(lPos) & Chr(32)
                                 End If
 
                             Case 2
-                                If sPrintText.Length + aIsoText(lPos).Length > (120) Then
-                                    sPrintText = sPrintText & vbCrLf & aIsoText(lPos) & Chr(32)
+                                If sPrintText.Length + aInfoWords(lPos).Length > (120) Then
+                                    sPrintText = sPrintText & vbCrLf & aInfoWords(lPos) & Chr(32)
                                     lPos2 = 3
                                 Else
-                                    sPrintText = sPrintText & aIsoText(lPos) & Chr(32)
+                                    sPrintText = sPrintText & aInfoWords(lPos) & Chr(32)
                                 End If
 
                             Case 3
-                                sPrintText = sPrintText & aIsoText(lPos) & Chr(32)
+                                sPrintText = sPrintText & aInfoWords(lPos) & Chr(32)
                         End Select
                     Next
             End Select
 
             '----- Zeile 1 (Info)
-            e.Graphics.DrawString(sPrintText & vbCrLf, fBoldFont, Brushes.Black, printWidthy, textPosy, oStrFormat)
+            e.Graphics.DrawString(sPrintText & vbCrLf, fBoldFont, Brushes.Black, printPosx, textPosy, oStrFormat)
         End If
 
         '------ Zeile 2 (Markisentyp)
@@ -209,16 +204,10 @@ Partial Public Class frmPrint
          frmParent.lblWidthHeight.Text & vbCrLf & "Befestigungsart:" & sTab & _
         first & second & vbCrLf & "Untergrund:" & sTab & sTab & _
         frmParent.lblAttachmentGround.Text & vbCrLf & sOutput & vbCrLf), _
-            fRegularFont, Brushes.Black, printWidthy, graphicPosy, oStrFormat)
+            fRegularFont, Brushes.Black, printPosx, graphicPosy, oStrFormat)
 
         ' Bild einfügen
         If frmParent.PicKonsole1.Image IsNot Nothing Then
-            Dim points(2) As Point
-
-            points(0) = New Point(300, CInt(graphicPosy) + 140)
-            points(1) = New Point(550, CInt(graphicPosy) + 140)
-            points(2) = New Point(150, CInt(graphicPosy) + 440)
-
             ' The drawing is placed at a fixed x of 300 and 140 below the awning block. Its
             ' printed size follows the image's own resolution.
             e.Graphics.DrawImage(frmParent.PicKonsole1.Image, New Point(300, CInt(graphicPosy) + 140))
@@ -227,11 +216,11 @@ Partial Public Class frmPrint
         '---------------------
         ' Konsolenbezeichnung nach Schema Ausgabe
         ' "Schnellkoordinate"
-        e.Graphics.DrawString(frmParent.lblKonsoleOut.Text, fKoordFont, Brushes.Black, printWidthy, graphicPosy + 150, oStrFormat)
+        e.Graphics.DrawString(frmParent.lblKonsoleOut.Text, fKoordFont, Brushes.Black, printPosx, graphicPosy + 150, oStrFormat)
 
-        '------ PREISE
+        '------ Markisenwerte
         ' Leerraum
-        sAllPrices = sTab5 & _
+        sAllValues = sTab5 & _
         "Windklasse:" & sTab & frmParent.cmbWK.Text.PadLeft(5) & vbCrLf & _
                 sTab5 & "Anzahl Arme: " & sTab & frmParent.cmbArms.Text.PadLeft(5) & vbCrLf & vbCrLf & _
                 sTab5 & "Montageplatte" & vbCrLf & _
@@ -254,10 +243,10 @@ Partial Public Class frmPrint
                     sTab5 & "Anzahl armnahe" & vbCrLf & sTab5 & "Konsolen pro" & vbCrLf & sTab5 & "Gelenkarm: " & sTab & _
                     frmParent.tbKonArm.Text.PadLeft(5) & vbCrLf & vbCrLf & _
                     sTab5 & "Anzahl obere" & vbCrLf & sTab5 & "Bef.mittel" & vbCrLf & sTab5 & "pro Konsole: " & sTab & frmParent.tbBefKon.Text.PadLeft(5) & vbCrLf & vbCrLf & _
-                    sTab5 & "Auszugskraft pro" & vbCrLf & sTab5 & "oberem " & vbCrLf & sTab5 & "Bef.mittel" & sTab & frmParent.lblAuszug.Text.PadLeft(5) & ("" & " kN") & vbCrLf
+                    sTab5 & "Auszugskraft pro" & vbCrLf & sTab5 & "oberem " & vbCrLf & sTab5 & "Bef.mittel" & sTab & frmParent.lblAuszug.Text.PadLeft(5) & " kN" & vbCrLf
         ' The right-hand column starts 200 right of the margin. PadLeft(5) right-aligns values of
         ' up to five characters under the tab stop. Longer values shift the units to the right.
-        e.Graphics.DrawString(sAllPrices, fRegularFont, Brushes.Black, printWidthy + 200, graphicPosy + 150, oStrFormat)
+        e.Graphics.DrawString(sAllValues, fRegularFont, Brushes.Black, printPosx + 200, graphicPosy + 150, oStrFormat)
 
 
         ' KONSOLEN
@@ -271,47 +260,47 @@ Partial Public Class frmPrint
                 ' bracket type. A "+" adds a second bracket in the same format, and a price may
                 ' follow in parentheses. An entry or "+" part shorter than two characters makes
                 ' Substring throw.
-                sNextPrice = frmParent.aKonVariants(lPos2).Trim
-                sPrice = GetPrice(sNextPrice)
-                aVariants = sNextPrice.Split("+"c)
+                sNextVariant = frmParent.aKonVariants(lPos2).Trim
+                sPrice = GetPrice(sNextVariant)
+                aVariants = sNextVariant.Split("+"c)
 
                 Select Case lPos2
                     Case 1
-                        sVar1 = "Konsole" & " Typ " & sNextPrice.Substring(1, 1) & vbCrLf & sNextPrice.Substring(0, 1) & " Stück" & vbCrLf
-                        If aVariants.GetLength(0) > 1 Then sVar1 = "Konsole" & " Typ " & sNextPrice.Substring(1, 1) & vbCrLf & sNextPrice.Substring(0, 1) & " Stück +" & vbCrLf & "Konsole Typ " & aVariants(1).Trim.Substring(1, 1) & vbCrLf & aVariants(1).Trim.Substring(0, 1) & " Stück" & vbCrLf
+                        sVar1 = "Konsole Typ " & sNextVariant.Substring(1, 1) & vbCrLf & sNextVariant.Substring(0, 1) & " Stück" & vbCrLf
+                        If aVariants.GetLength(0) > 1 Then sVar1 = "Konsole Typ " & sNextVariant.Substring(1, 1) & vbCrLf & sNextVariant.Substring(0, 1) & " Stück +" & vbCrLf & "Konsole Typ " & aVariants(1).Trim.Substring(1, 1) & vbCrLf & aVariants(1).Trim.Substring(0, 1) & " Stück" & vbCrLf
 
                     Case 2
-                        sVar2 = "Konsole" & " Typ " & sNextPrice.Substring(1, 1) & vbCrLf & sNextPrice.Substring(0, 1) & " Stück" & vbCrLf
-                        If aVariants.GetLength(0) > 1 Then sVar2 = "Konsole" & " Typ " & sNextPrice.Substring(1, 1) & vbCrLf & sNextPrice.Substring(0, 1) & " Stück +" & vbCrLf & "Konsole Typ " & aVariants(1).Trim.Substring(1, 1) & vbCrLf & aVariants(1).Trim.Substring(0, 1) & " Stück" & vbCrLf
+                        sVar2 = "Konsole Typ " & sNextVariant.Substring(1, 1) & vbCrLf & sNextVariant.Substring(0, 1) & " Stück" & vbCrLf
+                        If aVariants.GetLength(0) > 1 Then sVar2 = "Konsole Typ " & sNextVariant.Substring(1, 1) & vbCrLf & sNextVariant.Substring(0, 1) & " Stück +" & vbCrLf & "Konsole Typ " & aVariants(1).Trim.Substring(1, 1) & vbCrLf & aVariants(1).Trim.Substring(0, 1) & " Stück" & vbCrLf
 
                     Case 3
-                        sVar3 = "Konsole" & " Typ " & sNextPrice.Substring(1, 1) & vbCrLf & sNextPrice.Substring(0, 1) & " Stück" & vbCrLf & "Brutto " & sPrice
-                        If aVariants.GetLength(0) > 1 Then sVar3 = "Konsole" & " Typ " & sNextPrice.Substring(1, 1) & vbCrLf & sNextPrice.Substring(0, 1) & " Stück +" & vbCrLf & "Konsole Typ " & aVariants(1).Trim.Substring(1, 1) & vbCrLf & aVariants(1).Trim.Substring(0, 1) & " Stück" & vbCrLf
+                        sVar3 = "Konsole Typ " & sNextVariant.Substring(1, 1) & vbCrLf & sNextVariant.Substring(0, 1) & " Stück" & vbCrLf & "Brutto " & sPrice
+                        If aVariants.GetLength(0) > 1 Then sVar3 = "Konsole Typ " & sNextVariant.Substring(1, 1) & vbCrLf & sNextVariant.Substring(0, 1) & " Stück +" & vbCrLf & "Konsole Typ " & aVariants(1).Trim.Substring(1, 1) & vbCrLf & aVariants(1).Trim.Substring(0, 1) & " Stück" & vbCrLf
 
                 End Select
             Next
 
             ' Variante 1
-            e.Graphics.DrawString("Variante 1:" & vbCrLf & sVar1 & vbCrLf, fPriceFont, Brushes.Black, printWidthy, graphicPosy + 250, oStrFormat)
+            e.Graphics.DrawString("Variante 1:" & vbCrLf & sVar1 & vbCrLf, fPriceFont, Brushes.Black, printPosx, graphicPosy + 250, oStrFormat)
 
             ' Variante 2
             If sVar2.Trim <> "" Then
                 ' Formatierungserweiterung falls langer Text und + enthalten
-                fTabPos = 0
+                fVariantOffset = 0
                 ' A variant with "+" takes two more lines, so the next variant moves down 80 to
                 ' avoid overlapping it.
-                If sVar1.IndexOf("+"c) >= 0 Then fTabPos = 80
-                e.Graphics.DrawString("Variante 2:" & vbCrLf & sVar2 & vbCrLf, fPriceFont, Brushes.Black, printWidthy, graphicPosy + 350 + fTabPos, oStrFormat)
+                If sVar1.IndexOf("+"c) >= 0 Then fVariantOffset = 80
+                e.Graphics.DrawString("Variante 2:" & vbCrLf & sVar2 & vbCrLf, fPriceFont, Brushes.Black, printPosx, graphicPosy + 350 + fVariantOffset, oStrFormat)
             End If
 
             ' Variante 3
             If sVar3.Trim <> "" Then
                 ' Formatierungserweiterung falls langer Text und + enthalten
-                fTabPos = 0
+                fVariantOffset = 0
                 ' Variant 3 moves down 80 for each of variants 1 and 2 that has a "+".
-                If sVar1.IndexOf("+"c) >= 0 Then fTabPos = 80
-                If sVar2.IndexOf("+"c) >= 0 Then fTabPos += 80
-                e.Graphics.DrawString("Variante 3:" & vbCrLf & sVar3 & vbCrLf, fPriceFont, Brushes.Black, printWidthy, graphicPosy + 450 + fTabPos, oStrFormat)
+                If sVar1.IndexOf("+"c) >= 0 Then fVariantOffset = 80
+                If sVar2.IndexOf("+"c) >= 0 Then fVariantOffset += 80
+                e.Graphics.DrawString("Variante 3:" & vbCrLf & sVar3 & vbCrLf, fPriceFont, Brushes.Black, printPosx, graphicPosy + 450 + fVariantOffset, oStrFormat)
             End If
         End If
 
