@@ -24,13 +24,6 @@ Public Class frmVariant
         Dim sPictureKons As String
         Dim sPictureMars As String
 
-        Dim Image As Bitmap
-        Dim Image2 As Bitmap
-        Dim Image3 As Bitmap
-        Dim Image4 As Bitmap
-        Dim Image5 As Bitmap
-        Dim Image6 As Bitmap
-
         Dim sKonstypen() As String
 
         frmVarParent = m_Parent
@@ -56,47 +49,41 @@ Public Class frmVariant
             Select Case i
                 Case 1
                     PicVariant1A.SizeMode = PictureBoxSizeMode.StretchImage
-                    Image = New Bitmap(sPictureKons)
-                    PicVariant1A.Image = Image
+                    PicVariant1A.Image = New Bitmap(sPictureKons)
                     lblVariant1.Text = "Konsole Typ " & sKonsType.Substring(1, 1) & vbNewLine & sKonsType.Substring(0, 1) & " Stück" & vbNewLine
                     ' Only the part after the first "+" is read as the second bracket, with the
                     ' same quantity-then-type layout. Any further "+" parts are ignored.
-                    sKonstypen = sKonsType.Split(CChar("+"))
+                    sKonstypen = sKonsType.Split("+"c)
                     If sKonstypen.GetLength(0) > 1 Then
                         'es wird mehr als eine Konsole verwendet
                         lblVariant1.Text = "Konsole Typ " & sKonsType.Substring(1, 1) & vbNewLine & sKonsType.Substring(0, 1) & " Stück +" & vbNewLine & "Konsole Typ " & sKonstypen(1).Trim.Substring(1, 1) & vbNewLine & sKonstypen(1).Trim.Substring(0, 1) & " Stück" & vbNewLine
                         sPictureMars = frmVarParent.GetMarGraphics(sKonstypen(1).Trim, frmVarParent.frmParent.cmbMarType.Text)
                         PicVariant1B.SizeMode = PictureBoxSizeMode.StretchImage
-                        Image4 = New Bitmap(sPictureMars)
-                        PicVariant1B.Image = Image4
+                        PicVariant1B.Image = New Bitmap(sPictureMars)
                     End If
                 Case 2
                     PicVariant2A.SizeMode = PictureBoxSizeMode.StretchImage
-                    Image2 = New Bitmap(sPictureKons)
-                    PicVariant2A.Image = Image2
+                    PicVariant2A.Image = New Bitmap(sPictureKons)
                     lblVariant2.Text = "Konsole Typ " & sKonsType.Substring(1, 1) & vbNewLine & sKonsType.Substring(0, 1) & " Stück" & vbNewLine
-                    sKonstypen = sKonsType.Split(CChar("+"))
+                    sKonstypen = sKonsType.Split("+"c)
                     If sKonstypen.GetLength(0) > 1 Then
                         'es wird mehr als eine Konsole verwendet
                         lblVariant2.Text = "Konsole Typ " & sKonsType.Substring(1, 1) & vbNewLine & sKonsType.Substring(0, 1) & " Stück +" & vbNewLine & "Konsole Typ " & sKonstypen(1).Trim.Substring(1, 1) & vbNewLine & sKonstypen(1).Trim.Substring(0, 1) & " Stück" & vbNewLine
                         sPictureMars = frmVarParent.GetMarGraphics(sKonstypen(1).Trim, frmVarParent.frmParent.cmbMarType.Text)
                         PicVariant2B.SizeMode = PictureBoxSizeMode.StretchImage
-                        Image5 = New Bitmap(sPictureMars)
-                        PicVariant2B.Image = Image5
+                        PicVariant2B.Image = New Bitmap(sPictureMars)
                     End If
                 Case 3
                     PicVariant3A.SizeMode = PictureBoxSizeMode.StretchImage
-                    Image3 = New Bitmap(sPictureKons)
-                    PicVariant3A.Image = Image3
+                    PicVariant3A.Image = New Bitmap(sPictureKons)
                     lblVariant3.Text = "Konsole Typ " & sKonsType.Substring(1, 1) & vbNewLine & sKonsType.Substring(0, 1) & " Stück" & vbNewLine
-                    sKonstypen = sKonsType.Split(CChar("+"))
+                    sKonstypen = sKonsType.Split("+"c)
                     If sKonstypen.GetLength(0) > 1 Then
                         'es wird mehr als eine Konsole verwendet
                         lblVariant3.Text = "Konsole Typ " & sKonsType.Substring(1, 1) & vbNewLine & sKonsType.Substring(0, 1) & " Stück +" & vbNewLine & "Konsole Typ " & sKonstypen(1).Trim.Substring(1, 1) & vbNewLine & sKonstypen(1).Trim.Substring(0, 1) & " Stück" & vbNewLine
                         sPictureMars = frmVarParent.GetMarGraphics(sKonstypen(1).Trim, frmVarParent.frmParent.cmbMarType.Text)
                         PicVariant3B.SizeMode = PictureBoxSizeMode.StretchImage
-                        Image6 = New Bitmap(sPictureMars)
-                        PicVariant3B.Image = Image6
+                        PicVariant3B.Image = New Bitmap(sPictureMars)
                     End If
                 Case Else
 
