@@ -103,8 +103,7 @@ Public Class frmMain
 
     Private Sub btnVersion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVersion.Click
 
-        Dim sVersion As clsBerechnungen.struct_Version
-        sVersion = gvBerechnungen.show_Version
+        gvBerechnungen.show_Version()
 
     End Sub
 
